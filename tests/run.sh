@@ -4,10 +4,11 @@
 set -eu
 cd "$(dirname "$0")/.."
 dotnet build tests/HAT700.Tests -nologo -v q
+gcc -shared -fPIC -o stubs/ptyshim.so stubs/ptyshim.c -ldl
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 x=""; [ -n "${DISPLAY:-}" ] || x="xvfb-run -a"
 set +e
-MONO_IOMAP=all $x mono "$runner" tests/HAT700.Tests/bin/Debug/net48/HAT700.Tests.dll -noshadow 2>&1 | tee /tmp/hat700-tests.log
+LD_PRELOAD="$PWD/stubs/ptyshim.so" MONO_IOMAP=all $x mono "$runner" tests/HAT700.Tests/bin/Debug/net48/HAT700.Tests.dll -noshadow 2>&1 | tee /tmp/hat700-tests.log
 set -e
 summary=$(grep -E "Total: [0-9]+" /tmp/hat700-tests.log | tail -1)
 total=$(sed -E 's/.*Total: ([0-9]+).*/\1/' <<<"$summary")
