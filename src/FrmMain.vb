@@ -1,9 +1,12 @@
 Imports System.IO.Ports
 ''' <summary>
-''' The main window: the page tree, the panel that hosts the page in Define.fr, the port and
-''' address on the tool strip and the progress bar on the status strip.
+''' The main window: the menus, the page tree, the panel that hosts the page in Define.fr, the
+''' port and address on the tool strip and the progress bar on the status strip.
 ''' </summary>
 Public Class FrmMain
+
+    ''' <summary>Culture of each Define.Language member, for LanguageHelper.SetLanguage.</summary>
+    Private ReadOnly LanguageCulture() As String = {"zh-CN", "en", "zh-TW"}
 
     Private Sub FrmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Main_Work.MainForm = Me
@@ -17,6 +20,11 @@ Public Class FrmMain
         ComPortToolStripComboBox.Items.Add("USB")
         ComPortToolStripComboBox.Text = ComPort
         ModAddrToolStripComboBox.SelectedItem = CShort(ModAddr)
+        For Each name As String In Parameter.ContrName
+            ModelToolStripMenuItem.DropDownItems.Add(name, Nothing, AddressOf ModelMenuItem_Click)
+        Next
+        ApplyLanguage()
+        Main_Work.StartWork()
     End Sub
 
     Private Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -26,6 +34,7 @@ Public Class FrmMain
                 Exit Sub
             End If
         End If
+        If ComTimer IsNot Nothing Then ComTimer.Stop()
         SaveConfig()
     End Sub
 
@@ -40,6 +49,105 @@ Public Class FrmMain
         fr.FormBorderStyle = FormBorderStyle.None
         Panel1.Controls.Add(fr)
         fr.Show()
+    End Sub
+
+    ''' <summary>
+    ''' After new data: the shown page is closed with NewConfigFlag set, so its WriteValue leaves
+    ''' IndataConfig alone, and opened again, so its Load shows the new values.
+    ''' </summary>
+    Public Sub ReloadPage()
+        If InvokeRequired Then
+            Invoke(New MethodInvoker(AddressOf ReloadPage))
+            Exit Sub
+        End If
+        If Not fr.Visible Then Exit Sub
+        NewConfigFlag = True
+        ShowPage(Activator.CreateInstance(fr.GetType()))
+        NewConfigFlag = False
+    End Sub
+
+    Private Sub ComPortToolStripComboBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComPortToolStripComboBox.TextChanged
+        ComPort = ComPortToolStripComboBox.Text
+        USB_Com = (ComPort = "USB")
+    End Sub
+
+    Private Sub ModAddrToolStripComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ModAddrToolStripComboBox.SelectedIndexChanged
+        ModAddr = CByte(ModAddrToolStripComboBox.SelectedItem)
+    End Sub
+
+    Private Sub NewToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NewToolStripMenuItem.Click
+        IndataConfig_Init()
+        IndataConfig = InitConfig.Clone()
+        Config_string = Nothing
+        ReloadPage()
+    End Sub
+
+    Private Sub OpenToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click
+        Using dlg As New OpenFileDialog
+            dlg.Filter = "HGM (*.hgm)|*.hgm"
+            If dlg.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+            If LoadConfigs(dlg.FileName) Then
+                CheckModel()
+                ReloadPage()
+            End If
+        End Using
+    End Sub
+
+    Private Sub SaveToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
+        Using dlg As New SaveFileDialog
+            dlg.Filter = "HGM (*.hgm)|*.hgm"
+            dlg.DefaultExt = "hgm"
+            If dlg.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+            If Not SaveFile(dlg.FileName) Then MsgBox(Info(info_Text.文件类型错误), MsgBoxStyle.Exclamation, Info(info_Text.提示))
+        End Using
+    End Sub
+
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        Close()
+    End Sub
+
+    Private Sub ReadConfigToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReadConfigToolStripMenuItem.Click
+        ComCmd.RConfig = True
+    End Sub
+
+    Private Sub WriteConfigToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles WriteConfigToolStripMenuItem.Click
+        ComCmd.WConfig = True
+    End Sub
+
+    ''' <summary>Another model: its defaults are loaded and the shown page opened again.</summary>
+    Private Sub ModelMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        ModName = CType(sender, ToolStripItem).Text
+        CheckModel()
+        IndataConfig_Init()
+        IndataConfig = InitConfig.Clone()
+        ReloadPage()
+    End Sub
+
+    Private Sub CheckModel()
+        For Each item As ToolStripMenuItem In ModelToolStripMenuItem.DropDownItems
+            item.Checked = (item.Text = ModName)
+        Next
+    End Sub
+
+    Private Sub LanguageMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChineseToolStripMenuItem.Click, EnglishToolStripMenuItem.Click, TraditionalChineseToolStripMenuItem.Click
+        If sender Is EnglishToolStripMenuItem Then
+            LanguageSoft = Language.英文
+        ElseIf sender Is TraditionalChineseToolStripMenuItem Then
+            LanguageSoft = Language.繁体中文
+        Else
+            LanguageSoft = Language.简体中文
+        End If
+        ApplyLanguage()
+        ReloadPage()
+    End Sub
+
+    ''' <summary>Texts of the window, its menus and tree in LanguageSoft; checks the model.</summary>
+    Private Sub ApplyLanguage()
+        LanguageHelper.SetLanguage(LanguageCulture(LanguageSoft), Me)
+        ChineseToolStripMenuItem.Checked = (LanguageSoft = Language.简体中文)
+        EnglishToolStripMenuItem.Checked = (LanguageSoft = Language.英文)
+        TraditionalChineseToolStripMenuItem.Checked = (LanguageSoft = Language.繁体中文)
+        CheckModel()
     End Sub
 
 End Class

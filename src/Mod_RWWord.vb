@@ -86,8 +86,9 @@ Module Mod_RWWord
                 ZK.ByteNum &= GetZiku(AscW(Mid(ZK.StrWord, N, 1)))
             Next
             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteFlashZK写汉字")
-            ' Halving turns the count of hex digits into a count of bytes.
-            If ReadWriteZiKu(0, 10, &H803E000, Len(ZK.ByteNum) / 2, ZK.ByteNum) = False Then
+            ' Halving turns the count of hex digits into a count of bytes. With 256 characters or
+            ' fewer there are no glyphs to send.
+            If ZK.ByteNum <> "" AndAlso ReadWriteZiKu(0, 10, &H803E000, Len(ZK.ByteNum) / 2, ZK.ByteNum) = False Then
                 WorkNum = 0
                 Exit Sub
             Else

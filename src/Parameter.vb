@@ -21,7 +21,6 @@ Module Parameter
         确定退出程序
         读取数据失败
         模块配置读取完成
-        保存文件时出错
     End Enum
     Public ReadOnly info_Text_C() As String = {
         "提示",
@@ -33,8 +32,7 @@ Module Parameter
         "缺少字库文件，请与厂家联系！",
         "确定退出程序吗？",
         "读取数据失败！",
-        "模块配置读取完成！",
-        "保存文件时出错！"}
+        "模块配置读取完成！"}
     Public ReadOnly info_Text_TW() As String = {
         "提示",
         "應用程序已打開！",
@@ -45,8 +43,7 @@ Module Parameter
         "缺少字庫文件，請與廠家聯繫！",
         "確定退出程序嗎？",
         "讀取數據失敗！",
-        "模塊配置讀取完成！",
-        "保存文件時出錯！"}
+        "模塊配置讀取完成！"}
     Public ReadOnly info_Text_E() As String = {
         "Tip",
         "The application is already running!",
@@ -57,7 +54,6 @@ Module Parameter
         "The font file is missing, please contact the manufacturer!",
         "Exit the program?",
         "Reading data failed!",
-        "Module configuration read!",
-        "Error saving the file!"}
+        "Module configuration read!"}
 
 End Module

@@ -214,11 +214,11 @@ def main():
                 n = frame_length(bufs[src])
                 frame, bufs[src] = bufs[src][:n], bufs[src][n:]
                 reply = ctl.answer(frame, lines[src])
+                print("fn=%d rx %s tx %s" % (frame[1], frame.hex(" "), reply.hex(" ") if reply else "-"), flush=True)
                 if reply is None:
                     bufs[src] = b""
                 else:
                     os.write(src, reply)
-                print("fn=%d rx %s tx %s" % (frame[1], frame.hex(" "), reply.hex(" ") if reply else "-"), flush=True)
 
 
 if __name__ == "__main__":

@@ -49,6 +49,7 @@ Public Class ControllerStandin
 
     ''' <summary>How many requests with function code Fn the stand-in has answered or refused.</summary>
     Public Function Requests(ByVal Fn As Integer) As Integer
+        Threading.Thread.Sleep(300) ' the log line of the last reply may still be on its way
         Return Lines().FindAll(Function(l) l.StartsWith("fn=" & Fn & " ")).Count
     End Function
 
