@@ -874,4 +874,20 @@ Module Enums
         总数
     End Enum
 
+    ''' <summary>
+    ''' Indexes into IndataConfig of the AC voltage settings that Frm_ACVolt shows.
+    ''' </summary>
+    Enum ConfigArrayIndex
+        Gen_VoltageRating = PY_ACVolt + Config_ACVolt.额定电压
+        GenVolt_PTFitted = PY_ACVolt + Config_ACVolt.电压互感器使能
+        GenVolt_PTPrimary = PY_ACVolt + Config_ACVolt.电压互感器初级电压
+        GenVolt_PTSecondary = PY_ACVolt + Config_ACVolt.电压互感器次级电压
+        GenVolt_OverVoltSetPoint = PY_ACVolt + Config_ACVolt.电压过高使能
+        GenVolt_OverVoltSetValue = PY_ACVolt + Config_ACVolt.电压过高阈值
+        GenVolt_OverVoltReturnValue = PY_ACVolt + Config_ACVolt.电压过高返回阈值
+        GenVolt_UnderVoltSetPoint = PY_ACVolt + Config_ACVolt.电压过低使能
+        GenVolt_UnderVoltSetValue = PY_ACVolt + Config_ACVolt.电压过低阈值
+        GenVolt_UnderVoltReturnValue = PY_ACVolt + Config_ACVolt.电压过低返回阈值
+    End Enum
+
 End Module

@@ -19,6 +19,11 @@ Partial Class FrmMain
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Dim TreeNode1 As System.Windows.Forms.TreeNode = New System.Windows.Forms.TreeNode("交流电延时")
+        Dim TreeNode2 As System.Windows.Forms.TreeNode = New System.Windows.Forms.TreeNode("交流电压")
+        Dim TreeNode3 As System.Windows.Forms.TreeNode = New System.Windows.Forms.TreeNode("发电机组")
+        Dim TreeNode4 As System.Windows.Forms.TreeNode = New System.Windows.Forms.TreeNode("定时开停机")
+        Dim TreeNode5 As System.Windows.Forms.TreeNode = New System.Windows.Forms.TreeNode("输出设置")
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.NewToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -177,6 +182,17 @@ Partial Class FrmMain
         '
         Me.TreeView1.Dock = System.Windows.Forms.DockStyle.Left
         Me.TreeView1.HideSelection = False
+        TreeNode1.Name = "Frm_Delay"
+        TreeNode1.Text = "交流电延时"
+        TreeNode2.Name = "Frm_ACVolt"
+        TreeNode2.Text = "交流电压"
+        TreeNode3.Name = "Frm_Gen"
+        TreeNode3.Text = "发电机组"
+        TreeNode4.Name = "Frm_StartStop"
+        TreeNode4.Text = "定时开停机"
+        TreeNode5.Name = "Frm_Output"
+        TreeNode5.Text = "输出设置"
+        Me.TreeView1.Nodes.AddRange(New System.Windows.Forms.TreeNode() {TreeNode1, TreeNode2, TreeNode3, TreeNode4, TreeNode5})
         Me.TreeView1.Location = New System.Drawing.Point(0, 49)
         Me.TreeView1.Name = "TreeView1"
         Me.TreeView1.Size = New System.Drawing.Size(180, 530)
@@ -195,7 +211,7 @@ Partial Class FrmMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(924, 601)
+        Me.ClientSize = New System.Drawing.Size(980, 640)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.TreeView1)
         Me.Controls.Add(Me.StatusStrip1)

@@ -7,6 +7,10 @@ Public Class FrmMain
 
     ''' <summary>Culture of each Define.Language member, for LanguageHelper.SetLanguage.</summary>
     Private ReadOnly LanguageCulture() As String = {"zh-CN", "en", "zh-TW"}
+    ''' <summary>Texts of the tree nodes, in the order of TreeView1.Nodes.</summary>
+    Private ReadOnly NodeText_C() As String = {"交流电延时", "交流电压", "发电机组", "定时开停机", "输出设置"}
+    Private ReadOnly NodeText_TW() As String = {"交流電延時", "交流電壓", "發電機組", "定時開停機", "輸出設置"}
+    Private ReadOnly NodeText_E() As String = {"AC Delay", "AC Voltage", "Genset", "Scheduled Run", "Outputs"}
 
     Private Sub FrmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Main_Work.MainForm = Me
@@ -64,6 +68,11 @@ Public Class FrmMain
         NewConfigFlag = True
         ShowPage(Activator.CreateInstance(fr.GetType()))
         NewConfigFlag = False
+    End Sub
+
+    ''' <summary>Each node is named after the page class it shows.</summary>
+    Private Sub TreeView1_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterSelect
+        ShowPage(Activator.CreateInstance(Type.GetType("HAT700." & e.Node.Name)))
     End Sub
 
     Private Sub ComPortToolStripComboBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComPortToolStripComboBox.TextChanged
@@ -144,6 +153,9 @@ Public Class FrmMain
     ''' <summary>Texts of the window, its menus and tree in LanguageSoft; checks the model.</summary>
     Private Sub ApplyLanguage()
         LanguageHelper.SetLanguage(LanguageCulture(LanguageSoft), Me)
+        For i As Integer = 0 To TreeView1.Nodes.Count - 1
+            TreeView1.Nodes(i).Text = GetDisplayStr(NodeText_C, NodeText_TW, NodeText_E, i)
+        Next
         ChineseToolStripMenuItem.Checked = (LanguageSoft = Language.简体中文)
         EnglishToolStripMenuItem.Checked = (LanguageSoft = Language.英文)
         TraditionalChineseToolStripMenuItem.Checked = (LanguageSoft = Language.繁体中文)

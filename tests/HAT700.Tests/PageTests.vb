@@ -1,0 +1,87 @@
+''' <summary>The settings pages, opened from the main window's tree as a user opens them.</summary>
+Public Class PageTests
+    Implements IDisposable
+
+    Private ReadOnly Main As New FrmMain
+
+    Public Sub New()
+        If COM.IsOpen Then COM.Close()
+        Main.Show()
+        ModName = "HAT700"
+        LanguageSoft = Language.简体中文
+        IndataConfig_Init()
+        IndataConfig = InitConfig.Clone()
+    End Sub
+
+    Private Function Open(Of T As Form)() As T
+        Main.TreeView1.SelectedNode = Main.TreeView1.Nodes(GetType(T).Name)
+        Return CType(fr, T)
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ComTimer.Stop()
+        Main_Work.MainForm = Nothing
+        fr.Close()
+        Main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub PagesShowTheTableAndWriteEditsBackOnLeaving()
+        Dim delay As Frm_Delay = Open(Of Frm_Delay)()
+        Assert.Equal(10L, delay.EditConfig_1.CValue)
+        Assert.Equal("10s", delay.EditConfig_1.CView.Trim)
+        delay.EditConfig_1.CValue = 33
+
+        Dim gen As Frm_Gen = Open(Of Frm_Gen)()
+        Assert.Equal(CUShort(33), IndataConfig(0))
+        Assert.Equal(0, gen.ComboBox1.SelectedIndex)
+        Assert.Equal("12h", gen.EditConfig_3.CView.Trim)
+        gen.ComboBox1.SelectedIndex = 2
+
+        Open(Of Frm_Output)()
+        Assert.Equal(CUShort(2), IndataConfig(64))
+    End Sub
+
+    <Fact>
+    Public Sub ACVoltShowsThresholdsWithTheirVolts()
+        IndataConfig(ConfigArrayIndex.Gen_VoltageRating) = 400
+        IndataConfig(ConfigArrayIndex.GenVolt_OverVoltSetValue) = 110
+        Dim page As Frm_ACVolt = Open(Of Frm_ACVolt)()
+        Assert.Equal("110%(440V)", page.EditConfig_1.CView)
+        page.EditConfig_10.CValue = 230
+        Assert.Equal("110%(253V)", page.EditConfig_1.CView)
+    End Sub
+
+    <Fact>
+    Public Sub StartStopShowsWeekdaysForAWeeklyCycleAndStoresThemAsBits()
+        IndataConfig(85) = 1
+        IndataConfig(87) = &H22
+        Dim page As Frm_StartStop = Open(Of Frm_StartStop)()
+        Assert.True(page.CboChkList1.Visible)
+        Assert.False(page.ComboBox3.Visible)
+        Assert.Equal(&H22UI, page.CboChkList1.Value)
+        page.CboChkList1.Value = &H41
+        page.ComboBox2.SelectedIndex = 0
+        Assert.False(page.CboChkList1.Visible)
+        Open(Of Frm_Delay)()
+        Assert.Equal(CUShort(&H41), IndataConfig(87))
+        Assert.Equal(CUShort(0), IndataConfig(85))
+    End Sub
+
+    <Fact>
+    Public Sub OutputShowsTenRelaysForHAT780AndSixForHAT700()
+        Dim page As Frm_Output = Open(Of Frm_Output)()
+        Assert.False(page.Panel10.Visible)
+        Assert.Equal(Parameter.Output_C(32), page.ComboBox12.Text)
+
+        ModName = Parameter.ContrName_HAT780
+        IndataConfig_Init()
+        IndataConfig = InitConfig.Clone()
+        Main.ReloadPage()
+        page = CType(fr, Frm_Output)
+        Assert.True(page.Panel10.Visible)
+        Assert.Equal(Parameter.Output_780_C(32), page.ComboBox20.Text)
+        ModName = "HAT700"
+    End Sub
+
+End Class
