@@ -122,61 +122,19 @@ Module Parameter
         "NEL3 Trip"}
 
     ' HAT780 output functions
-    Public ReadOnly Output_780_C() As String = {
-        "未使用", "公共报警", "公共警告报警", "公共故障报警", "音响报警", "自动模式", "S1主用", "S2主用", "发电机组开机输出",
-        "S1电压正常", "S1电压异常", "S1电压瞬时异常", "S1发电机组开机输出", "S1电压无", "S1电压过高", "S1电压过低", "S1频率过高",
-        "S1频率过低", "S1缺相", "S1逆相序", "S2电压正常", "S2电压异常", "S2电压瞬时异常", "S2发电机组开机输出", "S2电压无",
-        "S2电压过高", "S2电压过低", "S2频率过高", "S2频率过低", "S2缺相", "S2逆相序", "开关转换失败", "S1合闸失败", "S1分闸失败",
-        "S2合闸失败", "S2分闸失败", "ATS闭锁", "S1负载过流跳闸", "S2负载过流跳闸", "强制分断故障报警", "S1发电机组故障",
-        "S2发电机组故障", "开关脱扣报警", "同步失败故障", "两路同时合闸故障", "S1负载过流警告", "S2负载过流警告", "强制分断警告", "电池欠压警告",
-        "电池过压警告", "同步失败警告", "同侧电源并联警告", "S1_PT断线", "遥控输出", "S2_PT断线", "S1合闸控制输出", "S1分闸控制输出",
-        "S2合闸控制输出", "S2分闸控制输出", "S1开关合闸状态", "S2开关合闸状态", "手动试机S1", "手动试机S2", "远端开机带载",
-        "远端开机不带载", "市电异常开机", "定时开机", "循环模式开机", "均衡运行模式开机", "主用模式开机", "定时不开机", "S1开机禁止",
-        "S2开机禁止", "S1合闸禁止", "S2合闸禁止", "等待S1准备合闸PF输入", "等待S2准备合闸PF输入", "NEL1卸载控制", "NEL2卸载控制",
-        "NEL3卸载控制", "旁路开关QS1合闸输出", "旁路开关QS1分闸输出", "旁路开关QS2合闸输出", "旁路开关QS2分闸输出", "旁路开关QS1合闸状态",
+    Public ReadOnly Output_780_C() As String = Output_C.Concat(New String() {
+        "旁路开关QS1合闸输出", "旁路开关QS1分闸输出", "旁路开关QS2合闸输出", "旁路开关QS2分闸输出", "旁路开关QS1合闸状态",
         "旁路开关QS2合闸状态", "旁路开关解锁状态", "ATSE在工作位置", "ATSE在试验位置", "ATSE在隔离位置", "S1闭锁", "S2闭锁",
-        "S1允许", "S2允许"}
-    Public ReadOnly Output_780_TW() As String = {
-        "未使用", "公共報警", "公共警告報警", "公共故障報警", "音響報警", "自動模式", "S1主用", "S2主用", "發電機組開機輸出",
-        "S1電壓正常", "S1電壓異常", "S1電壓瞬時異常", "S1發電機組開機輸出", "S1電壓無", "S1電壓過高", "S1電壓過低", "S1頻率過高",
-        "S1頻率過低", "S1缺相", "S1逆相序", "S2電壓正常", "S2電壓異常", "S2電壓瞬時異常", "S2發電機組開機輸出", "S2電壓無",
-        "S2電壓過高", "S2電壓過低", "S2頻率過高", "S2頻率過低", "S2缺相", "S2逆相序", "開關轉換失敗", "S1合閘失敗", "S1分閘失敗",
-        "S2合閘失敗", "S2分閘失敗", "ATS閉鎖", "S1負載過流跳閘", "S2負載過流跳閘", "強制分斷故障報警", "S1發電機組故障",
-        "S2發電機組故障", "開關脫扣報警", "同步失敗故障", "兩路同時合閘故障", "S1負載過流警告", "S2負載過流警告", "強制分斷警告", "電池欠壓警告",
-        "電池過壓警告", "同步失敗警告", "同側電源並聯警告", "S1_PT斷線", "遥控輸出", "S2_PT斷線", "S1合閘控制輸出", "S1分閘控制輸出",
-        "S2合閘控制輸出", "S2分閘控制輸出", "S1開關合閘狀態", "S2開關合閘狀態", "手動試機S1", "手動試機S2", "遠端開機帶載",
-        "遠端開機不帶載", "市電異常開機", "定時開機", "循環模式開機", "均衡運行模式開機", "主用模式開機", "定時不開機", "S1開機禁止",
-        "S2開機禁止", "S1合閘禁止", "S2合閘禁止", "等待S1準備合閘PF輸入", "等待S2準備合閘PF輸入", "NEL1卸載控制", "NEL2卸載控制",
-        "NEL3卸載控制", "旁路開關QS1合閘輸出", "旁路開關QS1分閘輸出", "旁路開關QS2合閘輸出", "旁路開關QS2分閘輸出", "旁路開關QS1合閘狀態",
+        "S1允许", "S2允许"}).ToArray()
+    Public ReadOnly Output_780_TW() As String = Output_TW.Concat(New String() {
+        "旁路開關QS1合閘輸出", "旁路開關QS1分閘輸出", "旁路開關QS2合閘輸出", "旁路開關QS2分閘輸出", "旁路開關QS1合閘狀態",
         "旁路開關QS2合閘狀態", "旁路開關解鎖狀態", "ATSE在工作位置", "ATSE在試驗位置", "ATSE在隔離位置", "S1閉鎖", "S2閉鎖",
-        "S1允許", "S2允許"}
-    Public ReadOnly Output_780_E() As String = {
-        "Not Used", "Common Alarm", "Common Warning", "Common Fault", "Audible Alarm",
-        "Auto Mode", "S1 Main", "S2 Main", "Genset Start", "S1 Voltage Normal",
-        "S1 Voltage Abnormal", "S1 Voltage Transient Abnormal", "S1 Genset Start",
-        "S1 No Voltage", "S1 Over Voltage", "S1 Under Voltage", "S1 Over Frequency",
-        "S1 Under Frequency", "S1 Phase Loss", "S1 Reverse Phase Sequence",
-        "S2 Voltage Normal", "S2 Voltage Abnormal", "S2 Voltage Transient Abnormal",
-        "S2 Genset Start", "S2 No Voltage", "S2 Over Voltage", "S2 Under Voltage",
-        "S2 Over Frequency", "S2 Under Frequency", "S2 Phase Loss",
-        "S2 Reverse Phase Sequence", "Transfer Failure", "S1 Close Failure", "S1 Open Failure",
-        "S2 Close Failure", "S2 Open Failure", "ATS Locked", "S1 Overcurrent Trip",
-        "S2 Overcurrent Trip", "Forced Open Fault", "S1 Genset Fault", "S2 Genset Fault",
-        "Breaker Trip Alarm", "Sync Failure Fault", "Both Closed Fault",
-        "S1 Overcurrent Warning", "S2 Overcurrent Warning", "Forced Open Warning",
-        "Battery Undervoltage Warning", "Battery Overvoltage Warning", "Sync Failure Warning",
-        "Same Side Parallel Warning", "S1 PT Broken", "Remote Output", "S2 PT Broken",
-        "S1 Close Output", "S1 Open Output", "S2 Close Output", "S2 Open Output", "S1 Closed",
-        "S2 Closed", "Manual Test S1", "Manual Test S2", "Remote Start On Load",
-        "Remote Start Off Load", "Mains Failure Start", "Scheduled Start", "Cycle Mode Start",
-        "Balanced Run Start", "Main Mode Start", "Scheduled Not Run", "S1 Start Inhibited",
-        "S2 Start Inhibited", "S1 Close Inhibited", "S2 Close Inhibited",
-        "Waiting S1 Ready Input", "Waiting S2 Ready Input", "NEL1 Trip", "NEL2 Trip",
-        "NEL3 Trip", "Bypass QS1 Close Output", "Bypass QS1 Open Output",
-        "Bypass QS2 Close Output", "Bypass QS2 Open Output", "Bypass QS1 Closed",
-        "Bypass QS2 Closed", "Bypass Unlocked", "ATSE In Work Position",
-        "ATSE In Test Position", "ATSE In Isolated Position", "S1 Locked", "S2 Locked",
-        "S1 Enabled", "S2 Enabled"}
+        "S1允許", "S2允許"}).ToArray()
+    Public ReadOnly Output_780_E() As String = Output_E.Concat(New String() {
+        "Bypass QS1 Close Output", "Bypass QS1 Open Output", "Bypass QS2 Close Output",
+        "Bypass QS2 Open Output", "Bypass QS1 Closed", "Bypass QS2 Closed", "Bypass Unlocked",
+        "ATSE In Work Position", "ATSE In Test Position", "ATSE In Isolated Position",
+        "S1 Locked", "S2 Locked", "S1 Enabled", "S2 Enabled"}).ToArray()
 
     ' timer cycle: day of month, day of week, every day
     Public ReadOnly Cycle_C() As String = {
@@ -225,12 +183,9 @@ Module Parameter
         "Voltage Normal", "Voltage Abnormal", "Voltage Transient Abnormal", "No Voltage"}
 
     ' S2 state (RealTimeData(90))
-    Public ReadOnly Status_S2_C() As String = {
-        "电压正常", "电压异常", "电压瞬时异常", "电压无"}
-    Public ReadOnly Status_S2_TW() As String = {
-        "電壓正常", "電壓異常", "電壓瞬時異常", "電壓無"}
-    Public ReadOnly Status_S2_E() As String = {
-        "Voltage Normal", "Voltage Abnormal", "Voltage Transient Abnormal", "No Voltage"}
+    Public ReadOnly Status_S2_C() As String = Status_S1_C
+    Public ReadOnly Status_S2_TW() As String = Status_S1_TW
+    Public ReadOnly Status_S2_E() As String = Status_S1_E
 
     ' genset state (RealTimeData(92))
     Public ReadOnly Status_Gen_C() As String = {
@@ -253,13 +208,12 @@ Module Parameter
         "S1 Closed", "S2 Closed", "S1 Open", "S2 Open", "Transfer Failure", "ATS Locked"}
 
     ' HAT780 switch state (RealTimeData(94))
-    Public ReadOnly Status_ATS_780_C() As String = {
-        "S1合闸", "S2合闸", "S1分闸", "S2分闸", "开关转换失败", "ATS闭锁", "旁路开关QS1合闸状态", "旁路开关QS2合闸状态"}
-    Public ReadOnly Status_ATS_780_TW() As String = {
-        "S1合閘", "S2合閘", "S1分閘", "S2分閘", "開關轉換失敗", "ATS閉鎖", "旁路開關QS1合閘狀態", "旁路開關QS2合閘狀態"}
-    Public ReadOnly Status_ATS_780_E() As String = {
-        "S1 Closed", "S2 Closed", "S1 Open", "S2 Open", "Transfer Failure", "ATS Locked",
-        "Bypass QS1 Closed", "Bypass QS2 Closed"}
+    Public ReadOnly Status_ATS_780_C() As String = Status_ATS_C.Concat(New String() {
+        "旁路开关QS1合闸状态", "旁路开关QS2合闸状态"}).ToArray()
+    Public ReadOnly Status_ATS_780_TW() As String = Status_ATS_TW.Concat(New String() {
+        "旁路開關QS1合閘狀態", "旁路開關QS2合閘狀態"}).ToArray()
+    Public ReadOnly Status_ATS_780_E() As String = Status_ATS_E.Concat(New String() {
+        "Bypass QS1 Closed", "Bypass QS2 Closed"}).ToArray()
 
     ' input functions
     Public ReadOnly Input_700_33_C() As String = {
