@@ -875,6 +875,28 @@ Module Enums
     End Enum
 
     ''' <summary>
+    ''' Commands of the monitor's buttons, each the Fun_05 coil offset it drives.
+    ''' </summary>
+    Enum RemoteControl
+        S1合闸 = Fun_05.遥控1路合闸
+        S1分闸 = Fun_05.遥控分闸
+        S2合闸 = Fun_05.遥控2路合闸
+        S2分闸 = Fun_05.遥控分闸_同地址0001H
+        自动 = Fun_05.自动_手动
+        S1投入允许 = Fun_05.S1主用状态设置
+        S2投入允许 = Fun_05.S2主用状态设置
+        报警复位 = Fun_05.报警复位
+        本端发电机组开机 = Fun_05.遥控发电机组开机
+        本端发电机组停机 = Fun_05.遥控发电机组停机
+        手动 = Fun_05.遥控输出口1输出
+        S2闭锁 = Fun_05.遥控输出口2输出
+        S1闭锁 = Fun_05.遥控输出口3输出
+        S1允许 = Fun_05.遥控输出口4输出
+        S2允许 = Fun_05.遥控输出口5输出
+        ATS闭锁 = Fun_05.遥控输出口6输出
+    End Enum
+
+    ''' <summary>
     ''' Indexes into IndataConfig of the AC voltage settings that Frm_ACVolt shows.
     ''' </summary>
     Enum ConfigArrayIndex

@@ -8,9 +8,9 @@ Public Class FrmMain
     ''' <summary>Culture of each Define.Language member, for LanguageHelper.SetLanguage.</summary>
     Private ReadOnly LanguageCulture() As String = {"zh-CN", "en", "zh-TW"}
     ''' <summary>Texts of the tree nodes, in the order of TreeView1.Nodes.</summary>
-    Private ReadOnly NodeText_C() As String = {"交流电延时", "交流电压", "发电机组", "定时开停机", "输出设置"}
-    Private ReadOnly NodeText_TW() As String = {"交流電延時", "交流電壓", "發電機組", "定時開停機", "輸出設置"}
-    Private ReadOnly NodeText_E() As String = {"AC Delay", "AC Voltage", "Genset", "Scheduled Run", "Outputs"}
+    Private ReadOnly NodeText_C() As String = {"交流电延时", "交流电压", "发电机组", "定时开停机", "输出设置", "监控"}
+    Private ReadOnly NodeText_TW() As String = {"交流電延時", "交流電壓", "發電機組", "定時開停機", "輸出設置", "監控"}
+    Private ReadOnly NodeText_E() As String = {"AC Delay", "AC Voltage", "Genset", "Scheduled Run", "Outputs", "Monitor"}
 
     Private Sub FrmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Main_Work.MainForm = Me
@@ -48,6 +48,7 @@ Public Class FrmMain
     ''' </summary>
     Public Sub ShowPage(ByVal NewPage As Form)
         fr.Close()
+        Main_Work.ModConfigRead = False
         fr = NewPage
         fr.TopLevel = False
         fr.FormBorderStyle = FormBorderStyle.None
@@ -64,16 +65,23 @@ Public Class FrmMain
             Invoke(New MethodInvoker(AddressOf ReloadPage))
             Exit Sub
         End If
-        If Not fr.Visible Then Exit Sub
+        If Not fr.Visible Or TreeView1.SelectedNode Is Nothing Then Exit Sub
         NewConfigFlag = True
-        ShowPage(Activator.CreateInstance(fr.GetType()))
+        ShowPage(NewPage(TreeView1.SelectedNode))
         NewConfigFlag = False
     End Sub
 
     ''' <summary>Each node is named after the page class it shows.</summary>
     Private Sub TreeView1_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterSelect
-        ShowPage(Activator.CreateInstance(Type.GetType("HAT700." & e.Node.Name)))
+        ShowPage(NewPage(e.Node))
     End Sub
+
+    ''' <summary>A new page for Node; the monitor node opens the monitor of the model.</summary>
+    Private Function NewPage(ByVal Node As TreeNode) As Form
+        Dim name As String = Node.Name
+        If name = "Monitor" Then name = IIf(ModName = Parameter.ContrName_HAT780, "frmWatch780", "frmWatch")
+        Return Activator.CreateInstance(Type.GetType("HAT700." & name))
+    End Function
 
     Private Sub ComPortToolStripComboBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComPortToolStripComboBox.TextChanged
         ComPort = ComPortToolStripComboBox.Text

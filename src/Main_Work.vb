@@ -46,8 +46,8 @@ Module Main_Work
 
     ''' <summary>First offset of each settings group in IndataConfig, in BigConfig order.</summary>
     Private ReadOnly GroupPY() As Integer = {PY_ACVolt, PY_ATS, PY_Gens, PY_Timer, PY_Load, PY_Input, PY_Output, PY_Module, PY_Total}
-    ''' <summary>Set once ModConfig has been read for the monitor that is open.</summary>
-    Private ModConfigRead As Boolean
+    ''' <summary>Set once ModConfig has been read for the monitor that is open; a new page clears it.</summary>
+    Public ModConfigRead As Boolean
 
     ''' <summary>Starts the communication loop: one step per tick of ComTimer.</summary>
     Public Sub StartWork()
@@ -73,7 +73,6 @@ Module Main_Work
     ''' the character list, else the monitor data.
     ''' </summary>
     Public Sub WorkStep()
-        If Not ComCmd.RMonitorConfig Then ModConfigRead = False
         If WorkNum <> 8 And Not (ComCmd.RConfig Or ComCmd.WConfig Or ComCmd.ReadUcode Or ComCmd.RMonitorConfig) Then Exit Sub
         If Not OpenCom() Then
             If ComCmd.RConfig Then ShowInfo(info_Text.读取数据失败)

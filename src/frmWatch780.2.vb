@@ -8,7 +8,7 @@ Partial Public Class frmWatch780
     ''' state. The second branch redraws everything from BitData, RealTimeData, ModConfig and
     ''' ModuleData.
     ''' </summary>
-    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' Or evaluates every operand, so all three checks run on each tick. A module name that
         ' differs from the monitored one is treated like lost communication, because the shown
         ' data would belong to another model.

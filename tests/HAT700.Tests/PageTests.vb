@@ -1,29 +1,6 @@
-''' <summary>The settings pages, opened from the main window's tree as a user opens them.</summary>
+''' <summary>The settings pages.</summary>
 Public Class PageTests
-    Implements IDisposable
-
-    Private ReadOnly Main As New FrmMain
-
-    Public Sub New()
-        If COM.IsOpen Then COM.Close()
-        Main.Show()
-        ModName = "HAT700"
-        LanguageSoft = Language.简体中文
-        IndataConfig_Init()
-        IndataConfig = InitConfig.Clone()
-    End Sub
-
-    Private Function Open(Of T As Form)() As T
-        Main.TreeView1.SelectedNode = Main.TreeView1.Nodes(GetType(T).Name)
-        Return CType(fr, T)
-    End Function
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        ComTimer.Stop()
-        Main_Work.MainForm = Nothing
-        fr.Close()
-        Main.Dispose()
-    End Sub
+    Inherits ShownMainWindow
 
     <Fact>
     Public Sub PagesShowTheTableAndWriteEditsBackOnLeaving()

@@ -6,6 +6,7 @@ Public Class WorkLoopTests
         IndataConfig_Init()
         IndataConfig = InitConfig.Clone()
         ReDim ModConfig(PY_Total - 1)
+        ModConfigRead = False
         ComCmd = New Cmd
         WorkNum = 0
     End Sub
