@@ -97,7 +97,7 @@ Module Main_Work
         Else
             If Not ModConfigRead Then
                 Dim buf() As UShort = ModConfig.Clone()
-                ModConfigRead = ReadGroups(buf)
+                ModConfigRead = ReadGroups(buf, False)
                 If Not ModConfigRead Then Exit Sub
                 ModConfig = buf
             End If
@@ -111,13 +111,13 @@ Module Main_Work
         End If
     End Sub
 
-    ''' <summary>Reads the eight settings groups into Target, moving the bar by 10 a group.</summary>
-    Private Function ReadGroups(ByVal Target() As UShort) As Boolean
+    ''' <summary>Reads the eight settings groups into Target; with ShowProgress the bar moves 10 a group.</summary>
+    Private Function ReadGroups(ByVal Target() As UShort, ByVal ShowProgress As Boolean) As Boolean
         For g As Integer = 0 To BigConfig.总数 - 1
             Dim count As Integer = GroupPY(g + 1) - GroupPY(g)
             If Not ReadWriteData(ModAddr, 3, Addr_ACVolt + 200 * g, count) Then Return False
             Array.Copy(InData, 0, Target, GroupPY(g), count)
-            If Not ComCmd.RMonitorConfig Then SetProgressBarValue((g + 1) * 10)
+            If ShowProgress Then SetProgressBarValue((g + 1) * 10)
         Next
         Return True
     End Function
@@ -142,7 +142,7 @@ Module Main_Work
     Private Sub ReadConfig()
         SetProgressBarValue(0)
         Dim buf() As UShort = IndataConfig.Clone()
-        Dim ok As Boolean = ReadGroups(buf) AndAlso ReadUcode()
+        Dim ok As Boolean = ReadGroups(buf, True) AndAlso ReadUcode()
         SetProgressBarValue(-1)
         If ok Then
             IndataConfig = buf
