@@ -15,8 +15,7 @@ Public Class FrmMain
     Private Sub FrmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Main_Work.MainForm = Me
         SysInit()
-        IndataConfig_Init()
-        IndataConfig = InitConfig.Clone()
+        LoadDefaults()
         COM.BaudRate = _BaudRate
         COM.StopBits = _StopBits
 
@@ -93,8 +92,7 @@ Public Class FrmMain
     End Sub
 
     Private Sub NewToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NewToolStripMenuItem.Click
-        IndataConfig_Init()
-        IndataConfig = InitConfig.Clone()
+        LoadDefaults()
         Config_string = Nothing
         ReloadPage()
     End Sub
@@ -135,9 +133,14 @@ Public Class FrmMain
     Private Sub ModelMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         ModName = CType(sender, ToolStripItem).Text
         CheckModel()
+        LoadDefaults()
+        ReloadPage()
+    End Sub
+
+    ''' <summary>The default table of ModName becomes the configuration.</summary>
+    Private Sub LoadDefaults()
         IndataConfig_Init()
         IndataConfig = InitConfig.Clone()
-        ReloadPage()
     End Sub
 
     Private Sub CheckModel()
