@@ -21,6 +21,10 @@ Public Class CboChkList
         AddHandler LstItems.ItemCheck, AddressOf LstItems_ItemCheck
     End Sub
 
+    Public Sub ClearItems()
+        LstItems.Items.Clear()
+    End Sub
+
     Public Sub AddRangeItem(ByVal Items As String())
         LstItems.Items.AddRange(Items)
         Value = m_Value

@@ -762,6 +762,7 @@ L1: 'L1
         Catch ex As Exception
             Com.DropDownWidth = iWidth
         End Try
+        g.Dispose()
 
     End Sub
 

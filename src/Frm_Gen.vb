@@ -12,6 +12,7 @@ Public Class Frm_Gen
         ReadValue()
     End Sub
     Private Sub initUI()
+        ComboBox1.Items.Clear()
         If LanguageSoft = Language.简体中文 Then
             ComboBox1.Items.AddRange(StartType_C)  '启动方式
         ElseIf LanguageSoft = Language.繁体中文 Then

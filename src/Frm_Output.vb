@@ -21,6 +21,11 @@ Public Class Frm_Output
 
     Private Sub initUI()
         Dim str As String()
+        ' A second call (ReadValue with NewConfigFlag set) fills the lists anew.
+        For Each box As ComboBox In New ComboBox() {ComboBox1, ComboBox2, ComboBox3, ComboBox4, ComboBox5, ComboBox6, ComboBox7, ComboBox8, ComboBox9, ComboBox10, _
+                                                    ComboBox11, ComboBox12, ComboBox13, ComboBox14, ComboBox15, ComboBox16, ComboBox17, ComboBox18, ComboBox19, ComboBox20}
+            box.Items.Clear()
+        Next
         ' Panels 5, 6, 7 and 10 hold relays 7 to 10, so only the HAT780 shows ten rows. Hidden
         ' rows are still read and written, so their entries pass through unchanged.
         If ModName = ContrName_HAT780 Then  '/*HAT780*/ 

@@ -18,6 +18,12 @@ Public Class Frm_StartStop
     End Sub
 
     Private Sub initUI()
+        ' A second call (ReadValue with NewConfigFlag set) fills the lists anew.
+        For Each box As ComboBox In New ComboBox() {ComboBox1, ComboBox2, ComboBox3, ComboBox4, ComboBox5, ComboBox6, ComboBox7, ComboBox8, ComboBox9}
+            box.Items.Clear()
+        Next
+        CboChkList1.ClearItems()
+        CboChkList2.ClearItems()
         '语言
         If LanguageSoft = Language.简体中文 Then
             ComboBox1.Items.AddRange(Parameter.DaiZai_C)
@@ -244,8 +250,13 @@ Public Class Frm_StartStop
                 EditConfig_1.CName = "Duration"
             End If
 
-            CheckBox2.Text = "Scheduled Not Run"
-            Label9.Text = "Run Mode"
+            If ModName = Parameter.ContrName_HAT780 Then
+                CheckBox2.Text = "Scheduled Not Run"
+            Else
+                CheckBox2.Text = "Scheduled Stop"
+            End If
+
+            Label9.Text = "Cycle Selection"
             Label8.Text = "Time(Day)"
             Label6.Text = "Time(Hour)"
             Label7.Text = "Time(Minute)"

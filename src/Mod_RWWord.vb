@@ -103,7 +103,7 @@ Module Mod_RWWord
             End If
         ElseIf ZK.WriteOther Then
             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteFlashZK写字符")
-            If ReadWriteZiKu(0, 10, &H803E800, Len(ZK.ByteNum), ZK.ByteNum) = False Then
+            If ReadWriteZiKu(0, 10, &H803E800, Len(ZK.ByteNum) / 2, ZK.ByteNum) = False Then
                 WorkNum = 0
                 Exit Sub
             Else
@@ -334,6 +334,9 @@ Module Mod_RWWord
         If ReadWriteZiKu(0, 10, &H8038000, Len(ZK.MenuString) / 2, ZK.MenuString) = False Then
             MsgBox(Common.Info(Parameter.info_Text.写入数据失败))
             WorkNum = 0
+        ElseIf ReadWriteZiKu(0, 9, &H8038000, 2) = False Then ' 加锁
+            MsgBox(Common.Info(Parameter.info_Text.写入数据失败))
+            WorkNum = 0
         Else
             Main_Work.SetProgressBarValue(-1)
             MsgBox(Common.Info(Parameter.info_Text.模块配置写入完成))
@@ -492,6 +495,8 @@ Module Mod_RWWord
         DispString = ""
         For A = 0 To 19
             If TmpBuff(A) >= 250 Then
+                ' A code cut off by the end of the field is dropped.
+                If A = 19 Then Exit For
                 Dim HZ_Add As Integer
                 ' (high - 250) * 256 + low + 1 is the 1-based list position, e.g. FA 05 gives the
                 ' 6th character. Positions past the list show a space.
@@ -529,6 +534,7 @@ Module Mod_RWWord
         Dim tmp_NextByteAddr As UInt16 = 0
         Dim tmp_int32 As Int32
         tmp_int32 = ByteLen
+        On Error GoTo ReadWriteZiKu_Over
         Com_Hold = True
         Do ' 分批发送
             If Main_Work.ProBarCurrentValue < 95 Then
@@ -660,8 +666,7 @@ Module Mod_RWWord
                 Exit Do
             End If
         Loop
-' Every path that does not raise ends here, releasing Com_Hold and setting ComData_Err from the
-' result.
+' Every path ends here, errors too, releasing Com_Hold and setting ComData_Err from the result.
 ReadWriteZiKu_Over:
         If Not ReadWriteZiKu Then ComData_Err = True Else ComData_Err = False
         Com_Hold = False

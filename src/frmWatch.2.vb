@@ -231,8 +231,8 @@ Partial Public Class frmWatch
 
             ' Each set bit adds one localized message. List order follows the order of these
             ' checks.
-            If BitState(Define.BitData(3), 8) Then lstAlert.Add(GetStr(UseStr.S1负载过流警告))
-            If BitState(Define.BitData(3), 9) Then lstAlert.Add(GetStr(UseStr.S2负载过流警告))
+            If BitState(Define.BitData(4), 0) Then lstAlert.Add(GetStr(UseStr.S1负载过流警告))
+            If BitState(Define.BitData(4), 1) Then lstAlert.Add(GetStr(UseStr.S2负载过流警告))
             If BitState(Define.BitData(4), 2) Then lstAlert.Add(GetStr(UseStr.强制分断警告报警))
             If BitState(Define.BitData(4), 3) Then lstAlert.Add(GetStr(UseStr.电池欠压警告))
             If BitState(Define.BitData(4), 4) Then lstAlert.Add(GetStr(UseStr.电池过压警告))
@@ -272,6 +272,7 @@ Partial Public Class frmWatch
                 End If
             Else
                 Label57.Text = GetStr(UseStr.警告报警) & "(0)"
+                Label57.BackColor = Color.White
             End If
 
             '故障报警
@@ -321,6 +322,7 @@ Partial Public Class frmWatch
                 End If
             Else
                 Label10.Text = GetStr(UseStr.故障报警) & "(0)"
+                Label10.BackColor = Color.White
             End If
 
 

@@ -45,6 +45,7 @@ Partial Public Class frmWatch780
             ' again.
             Label75.Text = "---" : Label66.Text = "---" : Label59.Text = "---" : Label58.Text = "---" : Label54.Text = "---" : Label21.Text = "---"
             ListBox1.Items.Clear() : ListBox2.Items.Clear()
+            Label57.BackColor = Color.White : Label10.BackColor = Color.White
         Else
             Button11.Enabled = True : Button12.Enabled = True : Button15.Enabled = True : Button13.Enabled = True : Button14.Enabled = True
             Button21.Enabled = True : Button19.Enabled = True : Button20.Enabled = True : Button17.Enabled = True : Button16.Enabled = True
@@ -171,7 +172,7 @@ Partial Public Class frmWatch780
                 ' Toggling on each tick makes the header flash. The blink period is twice the
                 ' timer interval.
                 If Label57.BackColor <> Color.Yellow Then Label57.BackColor = Color.Yellow Else Label57.BackColor = Color.White
-            Else : Label57.Text = GetStr(UseStr.警告报警) + "(0)"
+            Else : Label57.Text = GetStr(UseStr.警告报警) + "(0)" : Label57.BackColor = Color.White
             End If
 
             ' Tmplist is reused for faults, so it must be cleared first or warnings would appear
@@ -208,7 +209,7 @@ Partial Public Class frmWatch780
                 Label10.Text = GetStr(UseStr.故障报警) & "(" & ListBox2.Items.Count & ")"
                 ' Flashes red and white at the same rate as the warning header.
                 If Label10.BackColor <> Color.Red Then Label10.BackColor = Color.Red Else Label10.BackColor = Color.White
-            Else : Label10.Text = GetStr(UseStr.故障报警) + "(0)"
+            Else : Label10.Text = GetStr(UseStr.故障报警) + "(0)" : Label10.BackColor = Color.White
             End If
 
 

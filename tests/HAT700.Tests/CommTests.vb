@@ -27,6 +27,15 @@ Public Class CommTests
     End Sub
 
     <Fact>
+    Public Sub FlashTransferOnAClosedPortFailsAndFreesTheLoop()
+        If COM.IsOpen Then COM.Close()
+        Com_Err = False
+        Assert.False(ReadWriteZiKu(0, 9, &H803C000, 0))
+        Assert.True(ComData_Err)
+        Assert.False(Com_Hold)
+    End Sub
+
+    <Fact>
     Public Sub UsbCarriesFramesWithASequenceNumber()
         Using c As New ControllerStandin("HAT780")
             c.Connect(Usb:=True)

@@ -77,6 +77,10 @@ Public Class CommonTests
         Assert.Equal(CUShort(&HFA), IndataConfig(&HE4))
         Assert.Equal("主控柜A", string_Conversion_B(&HE4))
 
+        ' 19 letters leave one byte for the two-byte code, which is cut off.
+        string_Conversion_A("ABCDEFGHIJKLMNOPQRS主", &HE4)
+        Assert.Equal("ABCDEFGHIJKLMNOPQRS", string_Conversion_B(&HE4))
+
         string_Conversion_A("", &HEE)
         Assert.Equal(CUShort(&H2020), IndataConfig(&HEE + 9))
         Assert.Equal("", string_Conversion_B(&HEE))

@@ -10,6 +10,9 @@ Public Class MonitorTests
             WaitFor(Function() page.Label21.Text.StartsWith(Format(Now, "yyyy-MM-dd")))
             Assert.Equal("V1.2", page.Label66.Text)
             Assert.Equal("HAT700", page.Label75.Text)
+            ' With no alarms the headers stop blinking, white.
+            Assert.Equal(System.Drawing.Color.White, page.Label57.BackColor)
+            Assert.Equal(System.Drawing.Color.White, page.Label10.BackColor)
 
             c.Send("set 504 0x0008")
             WaitFor(Function() page.ListBox1.Items.Contains("电池欠压警告"))
@@ -17,6 +20,11 @@ Public Class MonitorTests
             page.Button21.PerformClick()
             WaitFor(Function() page.ListBox1.Items.Count = 0)
             Assert.Equal(1, c.Requests(5))
+
+            ' An overcurrent trip is a fault, not a warning.
+            c.Send("set 503 0x0100")
+            WaitFor(Function() page.ListBox2.Items.Count = 1)
+            Assert.Equal(0, page.ListBox1.Items.Count)
         End Using
         WaitFor(Function() Not CType(fr, frmWatch).Button21.Enabled)
     End Sub
@@ -42,6 +50,7 @@ Public Class MonitorTests
             WaitFor(Function() MonitorModName = "HAT700")
             WaitFor(Function() Not page.Button21.Enabled)
             Assert.Equal("  - - -", page.lbl_Status_S1.Text)
+            Assert.Equal(System.Drawing.Color.White, page.Label57.BackColor)
         End Using
     End Sub
 

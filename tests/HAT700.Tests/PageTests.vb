@@ -20,6 +20,27 @@ Public Class PageTests
     End Sub
 
     <Fact>
+    Public Sub PagesShownAgainForNewDataListEachEntryOnce()
+        Dim gen As Frm_Gen = ShowAgainWithNewConfig(Of Frm_Gen)()
+        Assert.Equal(Parameter.StartType_C.Length, gen.ComboBox1.Items.Count)
+        Dim output As Frm_Output = ShowAgainWithNewConfig(Of Frm_Output)()
+        Assert.Equal(Parameter.OutputAv_C.Length, output.ComboBox1.Items.Count)
+        Assert.Equal(Parameter.Output_C.Length, output.ComboBox12.Items.Count)
+        Dim startStop As Frm_StartStop = ShowAgainWithNewConfig(Of Frm_StartStop)()
+        Assert.Equal(24, startStop.ComboBox6.Items.Count)
+        Assert.Equal(Parameter.Cycle_C.Length, startStop.ComboBox2.Items.Count)
+    End Sub
+
+    ''' <summary>Opens the page, then shows it again while NewConfigFlag is set, as ReadValue allows.</summary>
+    Private Function ShowAgainWithNewConfig(Of T As Form)() As T
+        Dim page As T = Open(Of T)()
+        NewConfigFlag = True
+        page.Hide()
+        page.Show()
+        Return page
+    End Function
+
+    <Fact>
     Public Sub ACVoltShowsThresholdsWithTheirVolts()
         IndataConfig(ConfigArrayIndex.Gen_VoltageRating) = 400
         IndataConfig(ConfigArrayIndex.GenVolt_OverVoltSetValue) = 110
