@@ -905,8 +905,8 @@ L1: 'L1
 
 
     Public Sub ChkTxtMaxByte(ByVal sender As Object, Optional ByVal MaxByte As Integer = 20)
-        Dim command As Object = Encoding.Default.GetBytes(sender.Text)
-        If command.Length > MaxByte Then
+        Dim bytes As Byte() = Encoding.Default.GetBytes(sender.Text)
+        If bytes.Length > MaxByte Then
             Dim i As Integer
             ' Keeps the longest prefix whose byte count in the default code page does not exceed
             ' MaxByte, so a two-byte character is never cut in half. Example: 12 two-byte

@@ -1,17 +1,17 @@
 Public Class Frm_ACVolt
 
-    Private Sub Frm_Gen2_Volt_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_ACVolt_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
 
     End Sub
 
     ''' <summary>
     ''' Closing the form saves its values back into IndataConfig.
     ''' </summary>
-    Private Sub Frm_Gen2_Volt_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_ACVolt_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         WriteValue()
     End Sub
 
-    Private Sub Frm_Gen2_Volt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Frm_ACVolt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Call initUI()
         Call ReadValue()
     End Sub

@@ -13,35 +13,35 @@ Public Class LanguageHelper
             ' later step throws, the thread culture stays changed and some controls may already be
             ' translated.
             resources.ApplyResources(frm, "$this")
-            ApplyResouce(frm, resources)
+            ApplyResource(frm, resources)
 
             Return True
         Catch ex As Exception
             Return False
         End Try
     End Function
-    Private Shared Sub ApplyResouce(control As System.Windows.Forms.Control, res As System.ComponentModel.ComponentResourceManager)
+    Private Shared Sub ApplyResource(control As System.Windows.Forms.Control, res As System.ComponentModel.ComponentResourceManager)
         ' Each control's resources are looked up by its Name. Properties with no entry for the
         ' current culture keep their values.
         For Each c As Control In control.Controls
             res.ApplyResources(c, c.Name)
-            ApplyResouce(c, res)
+            ApplyResource(c, res)
             ' ToolStrip items are not in Controls, so menus and tool strips need their own walk.
             If c.GetType() Is GetType(ToolStrip) Or c.GetType().IsSubclassOf(GetType(ToolStrip)) Then
-                ApplyResouce(CType(c, ToolStrip), res)
+                ApplyResource(CType(c, ToolStrip), res)
             End If
         Next
     End Sub
-    Private Shared Sub ApplyResouce(toolstrip As ToolStrip, resources As System.ComponentModel.ComponentResourceManager)
+    Private Shared Sub ApplyResource(toolstrip As ToolStrip, resources As System.ComponentModel.ComponentResourceManager)
         If toolstrip.Items.Count > 0 Then
             For Each i As ToolStripItem In toolstrip.Items
-                ApplyResouce(i, resources)
+                ApplyResource(i, resources)
             Next
         End If
 
 
     End Sub
-    Private Shared Sub ApplyResouce(item As ToolStripItem, resources As System.ComponentModel.ComponentResourceManager)
+    Private Shared Sub ApplyResource(item As ToolStripItem, resources As System.ComponentModel.ComponentResourceManager)
 
         resources.ApplyResources(item, item.Name)
         ' Menu items with sub-menus derive from ToolStripDropDownItem. Their DropDownItems are
@@ -50,7 +50,7 @@ Public Class LanguageHelper
             Dim dropdownitem As ToolStripDropDownItem = CType(item, ToolStripDropDownItem)
             If dropdownitem.DropDownItems.Count > 0 Then
                 For Each i As ToolStripItem In dropdownitem.DropDownItems
-                    ApplyResouce(i, resources)
+                    ApplyResource(i, resources)
                 Next
             End If
 

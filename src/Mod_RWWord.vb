@@ -28,7 +28,7 @@ Module Mod_RWWord
         Public Const OtherChar_Addr As ULong = 134473728 '其它内容内部Flash中地址
 
         Public Shared WStrWordUcodeFlag As Boolean ' 写汉字到FLASH的Ucode编码标志
-        Public Shared ByteNum As String = ""
+        Public Shared ByteStr As String = ""
         Public Shared StrWord As String
         Public Shared StrWordUcode As String
         Public Shared WriteZiKuFlag As Boolean = True
@@ -74,21 +74,21 @@ Module Mod_RWWord
 
     Public Sub WriteFlashZK()
         debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteFlashZK()")
-        ' Early exits on failure leave NowWriteZK True and ByteNum filled.
+        ' Early exits on failure leave NowWriteZK True and ByteStr filled.
         ZK.NowWriteZK = True
 
         If ZK.WriteNewChinese Then
-            ZK.ByteNum = ""
+            ZK.ByteStr = ""
             Dim N As UInt16
             ' Only characters from the 257th on are sent: the three erased blocks hold 6144 / 24 =
             ' 256 glyphs of 24 bytes.
             For N = 257 To Len(ZK.StrWord) ' 取每个汉字点阵
-                ZK.ByteNum &= GetZiku(AscW(Mid(ZK.StrWord, N, 1)))
+                ZK.ByteStr &= GetZiku(AscW(Mid(ZK.StrWord, N, 1)))
             Next
             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteFlashZK写汉字")
             ' Halving turns the count of hex digits into a count of bytes. With 256 characters or
             ' fewer there are no glyphs to send.
-            If ZK.ByteNum <> "" AndAlso ReadWriteZiKu(0, 10, &H803E000, Len(ZK.ByteNum) / 2, ZK.ByteNum) = False Then
+            If ZK.ByteStr <> "" AndAlso ReadWriteZiKu(0, 10, &H803E000, Len(ZK.ByteStr) / 2, ZK.ByteStr) = False Then
                 WorkNum = 0
                 Exit Sub
             Else
@@ -103,7 +103,7 @@ Module Mod_RWWord
             End If
         ElseIf ZK.WriteOther Then
             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteFlashZK写字符")
-            If ReadWriteZiKu(0, 10, &H803E800, Len(ZK.ByteNum) / 2, ZK.ByteNum) = False Then
+            If ReadWriteZiKu(0, 10, &H803E800, Len(ZK.ByteStr) / 2, ZK.ByteStr) = False Then
                 WorkNum = 0
                 Exit Sub
             Else
@@ -117,7 +117,7 @@ Module Mod_RWWord
 
             End If
         End If
-        ZK.ByteNum = ""
+        ZK.ByteStr = ""
         ZK.NowWriteZK = False
     End Sub
     ' Get the lattice of Chinese and letters
@@ -340,7 +340,7 @@ Module Mod_RWWord
         Else
             Main_Work.SetProgressBarValue(-1)
             MsgBox(Common.Info(Parameter.info_Text.模块配置写入完成))
-            ZK.ByteNum = ""
+            ZK.ByteStr = ""
         End If
     End Sub
     '成功地把表示语言的字符串转换成控制器内的格式
@@ -356,7 +356,7 @@ Module Mod_RWWord
     Public Sub WriteZiKu(ByVal DataGridstr As String, Optional ByVal LabelStr As Boolean = False)
 
         Dim tempStr As String = ""
-        Dim Bye_num As Integer
+        Dim Byte_num As Integer
 
         Dim StrBuff As String
         Dim m As Integer
@@ -364,17 +364,17 @@ Module Mod_RWWord
         If Len(DataGridstr) > 0 Then
             ' Bytes are counted in the system ANSI code page, where a double-byte character counts
             ' 2; the field is 22 bytes.
-            Bye_num = System.Text.Encoding.Default.GetBytes(DataGridstr).Length
-            debugPrint("字符长度是" & Bye_num)
-            If Bye_num > 22 Then
+            Byte_num = System.Text.Encoding.Default.GetBytes(DataGridstr).Length
+            debugPrint("字符长度是" & Byte_num)
+            If Byte_num > 22 Then
                 ' This keeps the longest prefix of at most 22 bytes; a double-byte character that
                 ' would cross byte 22 is dropped.
                 For m = 11 To 22
-                    Bye_num = System.Text.Encoding.Default.GetBytes(Strings.Left(DataGridstr, m)).Length
-                    If Bye_num = 22 Then
+                    Byte_num = System.Text.Encoding.Default.GetBytes(Strings.Left(DataGridstr, m)).Length
+                    If Byte_num = 22 Then
                         DataGridstr = Strings.Left(DataGridstr, m)
                         Exit For
-                    ElseIf Bye_num > 22 Then
+                    ElseIf Byte_num > 22 Then
                         DataGridstr = Strings.Left(DataGridstr, m - 1)
                         Exit For
                     End If
@@ -383,7 +383,7 @@ Module Mod_RWWord
                 If Not LabelStr Then
                     ' Padding counts bytes, e.g. five double-byte characters (10 bytes) get 12
                     ' spaces.
-                    For m = Bye_num To 21 '字节数少补齐汉字
+                    For m = Byte_num To 21 '字节数少补齐汉字
                         DataGridstr &= " "
                     Next
                 End If
