@@ -49,7 +49,7 @@ Module Mod_RWWord
         Dim N As Integer
         If ZK.WriteNewChinese Then
             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ClrFlashZK解锁")
-            If ReadWriteZiKu(0, 9, &H803C800, 0) = False Then WorkNum = 0 : Exit Sub
+            If ReadWriteZiKu(0, 9, ZK.ChinesePoint_Addr, 0) = False Then WorkNum = 0 : Exit Sub
             ' Three 2048-byte blocks from &H803E000 are erased, and they include the &H803E800
             ' block, so a new-character write also clears the WriteOther block.
             For N = 0 To 2
@@ -58,9 +58,9 @@ Module Mod_RWWord
             Next
         ElseIf ZK.WriteOther Then
             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ClrFlashZK解锁")
-            If ReadWriteZiKu(0, 9, &H803E800, 0) = False Then WorkNum = 0 : Exit Sub
+            If ReadWriteZiKu(0, 9, ZK.OtherChar_Addr, 0) = False Then WorkNum = 0 : Exit Sub
             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ClrFlashZK擦除")
-            If ReadWriteZiKu(0, 9, &H803E800, 1) = False Then
+            If ReadWriteZiKu(0, 9, ZK.OtherChar_Addr, 1) = False Then
                 WorkNum = 0
                 Exit Sub
             Else
@@ -103,14 +103,14 @@ Module Mod_RWWord
             End If
         ElseIf ZK.WriteOther Then
             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteFlashZK写字符")
-            If ReadWriteZiKu(0, 10, &H803E800, Len(ZK.ByteStr) / 2, ZK.ByteStr) = False Then
+            If ReadWriteZiKu(0, 10, ZK.OtherChar_Addr, Len(ZK.ByteStr) / 2, ZK.ByteStr) = False Then
                 WorkNum = 0
                 Exit Sub
             Else
 
             End If
             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteFlashZK写字符加锁")
-            If ReadWriteZiKu(0, 9, &H803E800, 2) = False Then ' 写字符加锁
+            If ReadWriteZiKu(0, 9, ZK.OtherChar_Addr, 2) = False Then ' 写字符加锁
                 WorkNum = 0
                 Exit Sub
             Else
@@ -235,7 +235,7 @@ Module Mod_RWWord
         Dim N As Integer
         debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteUcode写入汉字的个数")
         ' The character count goes out before the code list, and its result is not checked.
-        ReadWriteData(0, 6, 20001, Strings.Len(ZK.StrWord), 0) '总的个数
+        ReadWriteData(0, 6, ZK.ChineseUcodeRead_Addr + 1, Strings.Len(ZK.StrWord), 0) '总的个数
         debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteUcode写Ucode码")
         Dim char_Uni As UInt16
         Dim char_Uni_A As String = ""
@@ -257,7 +257,7 @@ Module Mod_RWWord
             Dim BlockNum As Integer = Strings.Len(ZK.StrWordUcode) / 2 \ 2048
             If Strings.Len(ZK.StrWordUcode) / 2 Mod 2048 <> 0 Then BlockNum += 1
             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteUcode解锁")
-            If ReadWriteZiKu(0, 9, &H803C000, 0) = False Then
+            If ReadWriteZiKu(0, 9, ZK.ChineseUcodeWrite_Addr, 0) = False Then
                 WorkNum = 0
                 Exit Sub
             Else
@@ -265,7 +265,7 @@ Module Mod_RWWord
             End If
             For N = 0 To BlockNum - 1
                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteUcode擦除")
-                If ReadWriteZiKu(0, 9, &H803C000UL + N * 2048, 1) = False Then ' 擦除
+                If ReadWriteZiKu(0, 9, ZK.ChineseUcodeWrite_Addr + N * 2048, 1) = False Then ' 擦除
 
                     WorkNum = 0
                     Exit Sub
@@ -274,7 +274,7 @@ Module Mod_RWWord
                 End If
             Next
             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteUcode写数据")
-            If ReadWriteZiKu(0, 10, &H803C000, Len(ZK.StrWordUcode) / 2, ZK.StrWordUcode) = False Then ' 写汉字
+            If ReadWriteZiKu(0, 10, ZK.ChineseUcodeWrite_Addr, Len(ZK.StrWordUcode) / 2, ZK.StrWordUcode) = False Then ' 写汉字
                 MsgBox(Common.Info(Parameter.info_Text.写入数据失败))
                 WorkNum = 0
 
@@ -283,7 +283,7 @@ Module Mod_RWWord
 
             End If
             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteUcode加锁")
-            If ReadWriteZiKu(0, 9, &H803C000, 2) = False Then ' 写汉字加锁
+            If ReadWriteZiKu(0, 9, ZK.ChineseUcodeWrite_Addr, 2) = False Then ' 写汉字加锁
                 WorkNum = 0
                 Exit Sub
             Else
@@ -305,36 +305,36 @@ Module Mod_RWWord
         ' An exact multiple erases only whole blocks, e.g. 4096 bytes erases 2. An empty string
         ' erases nothing and writes zero bytes.
         If Strings.Len(ZK.MenuString) / 2 Mod 2048 = 0 Then
-            If ReadWriteZiKu(0, 9, &H8038000, 0) = False Then ' 解锁
+            If ReadWriteZiKu(0, 9, ZK.StringPosition_Addr, 0) = False Then ' 解锁
                 WorkNum = 0
                 Exit Sub
             End If
             For N = 0 To BlockNum - 1
-                If ReadWriteZiKu(0, 9, &H8038000UL + N * 2048, 1) = False Then ' 擦除
+                If ReadWriteZiKu(0, 9, ZK.StringPosition_Addr + N * 2048, 1) = False Then ' 擦除
                     WorkNum = 0
                     Exit Sub
                 End If
             Next
         Else
-            If ReadWriteZiKu(0, 9, &H8038000, 0) = False Then ' 解锁
+            If ReadWriteZiKu(0, 9, ZK.StringPosition_Addr, 0) = False Then ' 解锁
                 WorkNum = 0
                 Exit Sub
             End If
             For N = 0 To BlockNum - 1
-                If ReadWriteZiKu(0, 9, &H8038000UL + N * 2048, 1) = False Then ' 擦除
+                If ReadWriteZiKu(0, 9, ZK.StringPosition_Addr + N * 2048, 1) = False Then ' 擦除
                     WorkNum = 0
                     Exit Sub
                 End If
             Next
-            If ReadWriteZiKu(0, 9, &H8038000UL + BlockNum * 2048, 1) = False Then ' 擦除最后一块
+            If ReadWriteZiKu(0, 9, ZK.StringPosition_Addr + BlockNum * 2048, 1) = False Then ' 擦除最后一块
                 WorkNum = 0
                 Exit Sub
             End If
         End If
-        If ReadWriteZiKu(0, 10, &H8038000, Len(ZK.MenuString) / 2, ZK.MenuString) = False Then
+        If ReadWriteZiKu(0, 10, ZK.StringPosition_Addr, Len(ZK.MenuString) / 2, ZK.MenuString) = False Then
             MsgBox(Common.Info(Parameter.info_Text.写入数据失败))
             WorkNum = 0
-        ElseIf ReadWriteZiKu(0, 9, &H8038000, 2) = False Then ' 加锁
+        ElseIf ReadWriteZiKu(0, 9, ZK.StringPosition_Addr, 2) = False Then ' 加锁
             MsgBox(Common.Info(Parameter.info_Text.写入数据失败))
             WorkNum = 0
         Else
