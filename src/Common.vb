@@ -89,7 +89,6 @@ Module Common
     End Sub
 
     Public Function SaveFile(ByVal FileName As String) As Boolean
-        Dim i As Integer = 0
         SaveFile = False
 
         If Len(FileName) < 5 Then
@@ -350,7 +349,7 @@ L0:
             ' jump to L2 and reuse it.
             If YzCode = 255 Then YzCode = 0
             YzCode += 1
-            Addr = CType(YzCode, Byte)
+            Addr = YzCode
         Else
             ZB = 120 ' 串口MODBUS帧，最大可支持252个字节，这里为触发大数据帧传送，定义一个较小的字节数
         End If
@@ -445,9 +444,9 @@ L2: 'L2
         ' for later chunks.
         SendBuf(0) = Addr
         SendBuf(1) = FunNum
-        SendBuf(2) = (CType(StartAddr + PY, System.UInt16) >> 8) ' Hi(StartAddr + PY)
+        SendBuf(2) = (StartAddr + PY) >> 8 ' Hi(StartAddr + PY)
         SendBuf(3) = (StartAddr + PY And &HFF) ' Low(StartAddr + PY)
-        SendBuf(4) = CType(ZY, System.UInt16) >> 8 ' Hi(ZY)
+        SendBuf(4) = ZY >> 8 ' Hi(ZY)
         SendBuf(5) = ZY And &HFF ' Low(ZY)
         ' Modbus CRC-16 starts at FFFF and is sent low byte first.
         CRCH = 255 : CRCL = &HFF
@@ -524,7 +523,7 @@ L2: 'L2
         ' 接收到的数据进入数组InData, 将对应的十六进制数组转换为UShort
         CRCH = 255 : CRCL = &HFF
         ' CRC covers everything except the two trailing CRC bytes.
-        For BitMin = 0 To CType(ByteNum - 3, System.UInt16)
+        For BitMin = 0 To ByteNum - 3
             Calc_CRC(RecBuf(BitMin))
         Next
 
@@ -535,7 +534,7 @@ L2: 'L2
             ReDim Preserve InData(arrLength / 2 - 1 + PY) ' 每次增加一个ZY大小数字的数组
             ' 校验CRC是否正确
             If RecBuf(ByteNum - 2) = CRCL And RecBuf(ByteNum - 1) = CRCH Then
-                For BitMin = 0 To CType(arrLength - 1, UShort) Step 2
+                For BitMin = 0 To arrLength - 1 Step 2
                     InData(BitMin / 2 + PY) = RecBuf(BitMin + ZL)
                     InData(BitMin / 2 + PY) = (InData(BitMin / 2 + PY) << 8) + RecBuf(BitMin + ZL + 1)
                 Next

@@ -126,8 +126,6 @@ Module Mod_RWWord
         Dim BZiKu(23) As Byte
         Dim Num As Int32
         Dim ZiKuStr As New StringBuilder
-        Dim ZiKu(47) As String
-        Dim TempString(47) As String
         Dim N As Byte
         Dim ByteH As Byte
         Dim ByteL As Byte
@@ -237,7 +235,6 @@ Module Mod_RWWord
         ' The character count goes out before the code list, and its result is not checked.
         ReadWriteData(0, 6, ZK.ChineseUcodeRead_Addr + 1, Strings.Len(ZK.StrWord), 0) '总的个数
         debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteUcode写Ucode码")
-        Dim char_Uni As UInt16
         Dim char_Uni_A As String = ""
         Dim StrRight As String
         ZK.StrWordUcode = ""
@@ -491,7 +488,6 @@ Module Mod_RWWord
             TmpBuff(A * 2 + 1) = (IndataConfig(N + A)) >> 8 ' 取高字节
         Next
         Dim DispString As String
-        Dim m As Int16
         DispString = ""
         For A = 0 To 19
             If TmpBuff(A) >= 250 Then
@@ -500,7 +496,7 @@ Module Mod_RWWord
                 Dim HZ_Add As Integer
                 ' (high - 250) * 256 + low + 1 is the 1-based list position, e.g. FA 05 gives the
                 ' 6th character. Positions past the list show a space.
-                HZ_Add = CInt((TmpBuff(A) - 250) * 256 + TmpBuff(A + 1) + 1)
+                HZ_Add = (TmpBuff(A) - 250) * 256 + TmpBuff(A + 1) + 1
                 If HZ_Add <= Strings.Len(ZK.StrWord) Then
                     DispString &= Mid(ZK.StrWord, HZ_Add, 1)
                 Else
@@ -525,15 +521,10 @@ Module Mod_RWWord
         debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKu功能码" & FunNum & "起始地址" & vbTab & StartAddr & "长度" & ByteLen & "内容" & ByteStr)
         Dim DataToSend() As Byte = New Byte(0) {}
         Dim DataToRec() As Byte
-        Dim DatCout As UInt16 = 0
-        Dim SendDat_CNT As Byte = 3
         Dim RecDat_CNT As Byte = 3
         Dim N As UInt16
         Dim KK As UInt16 = 0
         Dim tmp_FirstByteLen As UInt16
-        Dim tmp_NextByteAddr As UInt16 = 0
-        Dim tmp_int32 As Int32
-        tmp_int32 = ByteLen
         On Error GoTo ReadWriteZiKu_Over
         Com_Hold = True
         Do ' 分批发送
