@@ -107,7 +107,7 @@ Module Define
     Public ModuleData(22) As UInt16
 
     Public FirstConnect As Boolean '是否刚连接上，此时要保证读实时采样在ReadMode之后
-    Public RemoteContorlFlag As Byte = 1
+    Public RemoteControlFlag As Byte = 1
 
     Public TestConnect As Boolean = False '检查是否联机
     Public WriteModaddr As Byte = 0   '置1表示上传新NEW设置地址

@@ -16,12 +16,12 @@ Module Initvalue
         If ModName = ContrName_HAT780 Then
             IndataConfig_Init_780()
         Else
-            IndataConfig_Init_700_Seriel() '700GT
+            IndataConfig_Init_700_Series() '700GT
         End If
 
     End Sub
     '700GT SERIEL this value for init have form File in Config 
-    Public Sub IndataConfig_Init_700_Seriel()
+    Public Sub IndataConfig_Init_700_Series()
         ' Writes every index 0 to 247 and does not size the array itself, so it relies on
         ' InitConfig already holding at least 248 elements. Calling it before IndataConfig_Init
         ' has run the ReDim is not covered here.

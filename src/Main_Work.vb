@@ -84,7 +84,7 @@ Module Main_Work
         End If
 
         If WorkNum = 8 Then
-            ReadWriteData(ModAddr, 5, Addr_Fun_05 + ComCmd.RemoteControl, IIf(RemoteContorlFlag = 1, &HFF00, 0))
+            ReadWriteData(ModAddr, 5, Addr_Fun_05 + ComCmd.RemoteControl, IIf(RemoteControlFlag = 1, &HFF00, 0))
             WorkNum = 0
         ElseIf ComCmd.RConfig Then
             ComCmd.RConfig = False

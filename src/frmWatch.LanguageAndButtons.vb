@@ -341,16 +341,16 @@ Partial Public Class frmWatch
 #End Region
 
     ''' <summary>
-    ''' Btn_11 and Btn_12 send the same 手动 command and differ only in RemoteContorlFlag: 1 here, 0
+    ''' Btn_11 and Btn_12 send the same 手动 command and differ only in RemoteControlFlag: 1 here, 0
     ''' in Btn_12. Every handler writes the flag and the command first, then sets WorkNum to 8.
     ''' </summary>
     Private Sub Btn_11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_11.Click
-        Define.RemoteContorlFlag = 1
+        Define.RemoteControlFlag = 1
         Define.ComCmd.RemoteControl = Enums.RemoteControl.手动
         Define.WorkNum = 8
     End Sub
     Private Sub Btn_12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_12.Click
-        Define.RemoteContorlFlag = 0
+        Define.RemoteControlFlag = 0
         Define.ComCmd.RemoteControl = Enums.RemoteControl.手动
         Define.WorkNum = 8
     End Sub
@@ -359,52 +359,52 @@ Partial Public Class frmWatch
     ''' to 1 and the even-numbered one sets it to 0.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click 'S2控制输出开
-        Define.RemoteContorlFlag = 1
+        Define.RemoteControlFlag = 1
         Define.ComCmd.RemoteControl = Enums.RemoteControl.S2闭锁
         Define.WorkNum = 8
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click 'S2控制输出关
-        Define.RemoteContorlFlag = 0
+        Define.RemoteControlFlag = 0
         Define.ComCmd.RemoteControl = Enums.RemoteControl.S2闭锁
         Define.WorkNum = 8
     End Sub
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click 'S1控制输出开
-        Define.RemoteContorlFlag = 1
+        Define.RemoteControlFlag = 1
         Define.ComCmd.RemoteControl = Enums.RemoteControl.S1闭锁
         Define.WorkNum = 8
     End Sub
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click 'S1控制输出关
-        Define.RemoteContorlFlag = 0
+        Define.RemoteControlFlag = 0
         Define.ComCmd.RemoteControl = Enums.RemoteControl.S1闭锁
         Define.WorkNum = 8
     End Sub
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click 'S1开关允许开
-        Define.RemoteContorlFlag = 1
+        Define.RemoteControlFlag = 1
         Define.ComCmd.RemoteControl = Enums.RemoteControl.S1允许
         Define.WorkNum = 8
     End Sub
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click 'S1开关允许关
-        Define.RemoteContorlFlag = 0
+        Define.RemoteControlFlag = 0
         Define.ComCmd.RemoteControl = Enums.RemoteControl.S1允许
         Define.WorkNum = 8
     End Sub
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click 'S2开关允许开
-        Define.RemoteContorlFlag = 1
+        Define.RemoteControlFlag = 1
         Define.ComCmd.RemoteControl = Enums.RemoteControl.S2允许
         Define.WorkNum = 8
     End Sub
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click 'S2开关允许关
-        Define.RemoteContorlFlag = 0
+        Define.RemoteControlFlag = 0
         Define.ComCmd.RemoteControl = Enums.RemoteControl.S2允许
         Define.WorkNum = 8
     End Sub
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
-        Define.RemoteContorlFlag = 1
+        Define.RemoteControlFlag = 1
         Define.ComCmd.RemoteControl = Enums.RemoteControl.ATS闭锁
         Define.WorkNum = 8
     End Sub
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
-        Define.RemoteContorlFlag = 0
+        Define.RemoteControlFlag = 0
         Define.ComCmd.RemoteControl = Enums.RemoteControl.ATS闭锁
         Define.WorkNum = 8
     End Sub
@@ -414,12 +414,12 @@ Partial Public Class frmWatch
     ''' command with the flag cleared, not the 手动 command.
     ''' </summary>
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
-        Define.RemoteContorlFlag = 0
+        Define.RemoteControlFlag = 0
         Define.ComCmd.RemoteControl = Enums.RemoteControl.自动
         Define.WorkNum = 8
     End Sub
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
-        Define.RemoteContorlFlag = 1
+        Define.RemoteControlFlag = 1
         Define.ComCmd.RemoteControl = Enums.RemoteControl.自动
         Define.WorkNum = 8
     End Sub
@@ -428,12 +428,12 @@ Partial Public Class frmWatch
     ''' 1.
     ''' </summary>
     Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
-        Define.RemoteContorlFlag = 1
+        Define.RemoteControlFlag = 1
         Define.ComCmd.RemoteControl = Enums.RemoteControl.S1合闸
         Define.WorkNum = 8
     End Sub
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
-        Define.RemoteContorlFlag = 1
+        Define.RemoteControlFlag = 1
         Define.ComCmd.RemoteControl = Enums.RemoteControl.S1分闸
         Define.WorkNum = 8
     End Sub
@@ -441,37 +441,37 @@ Partial Public Class frmWatch
     ''' Button14 is captioned S1主用, but it sends S1投入允许. Button18 does the same for S2 with S2投入允许.
     ''' </summary>
     Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
-        Define.RemoteContorlFlag = 1
+        Define.RemoteControlFlag = 1
         Define.ComCmd.RemoteControl = Enums.RemoteControl.S1投入允许
         Define.WorkNum = 8
     End Sub
     Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
-        Define.RemoteContorlFlag = 1
+        Define.RemoteControlFlag = 1
         Define.ComCmd.RemoteControl = Enums.RemoteControl.S2投入允许
         Define.WorkNum = 8
     End Sub
     Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
-        Define.RemoteContorlFlag = 1
+        Define.RemoteControlFlag = 1
         Define.ComCmd.RemoteControl = Enums.RemoteControl.S2合闸
         Define.WorkNum = 8
     End Sub
     Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
-        Define.RemoteContorlFlag = 1
+        Define.RemoteControlFlag = 1
         Define.ComCmd.RemoteControl = Enums.RemoteControl.S2分闸
         Define.WorkNum = 8
     End Sub
     Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
-        Define.RemoteContorlFlag = 1
+        Define.RemoteControlFlag = 1
         Define.ComCmd.RemoteControl = Enums.RemoteControl.本端发电机组开机
         Define.WorkNum = 8
     End Sub
     Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click
-        Define.RemoteContorlFlag = 1
+        Define.RemoteControlFlag = 1
         Define.ComCmd.RemoteControl = Enums.RemoteControl.本端发电机组停机
         Define.WorkNum = 8
     End Sub
     Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button21.Click
-        Define.RemoteContorlFlag = 1
+        Define.RemoteControlFlag = 1
         Define.ComCmd.RemoteControl = Enums.RemoteControl.报警复位
         Define.WorkNum = 8
     End Sub

@@ -226,11 +226,11 @@ Partial Public Class frmWatch780
                                           Enums.RemoteControl.本端发电机组停机, Enums.RemoteControl.报警复位}
         Dim i As Integer = Array.IndexOf(pairs, sender)
         If i >= 0 Then
-            Define.RemoteContorlFlag = IIf(i Mod 2 = 0, 1, 0)
+            Define.RemoteControlFlag = IIf(i Mod 2 = 0, 1, 0)
             Define.ComCmd.RemoteControl = pairCommand(i \ 2)
         Else
             i = Array.IndexOf(singles, sender)
-            Define.RemoteContorlFlag = IIf(sender Is Button11, 0, 1)
+            Define.RemoteControlFlag = IIf(sender Is Button11, 0, 1)
             Define.ComCmd.RemoteControl = singleCommand(i)
         End If
         Define.WorkNum = 8

@@ -67,7 +67,7 @@ Public Class WorkLoopTests
             Assert.Equal(Now.Year Mod 100, CInt(RealTimeData(Monitor.控制器时间年)))
             Assert.Equal(CUShort(49), ModConfig(159))
 
-            RemoteContorlFlag = 1
+            RemoteControlFlag = 1
             ComCmd.RemoteControl = Fun_05.报警复位
             WorkNum = 8
             WorkStep()
