@@ -39,7 +39,7 @@ def enum(name):
 
 def defaults(model):
     text = open(os.path.join(SRC, "Initvalue.vb"), encoding="utf-8").read()
-    sub = "IndataConfig_Init_780" if model == "HAT780" else "IndataConfig_Init_700_Seriel"
+    sub = "IndataConfig_Init_780" if model == "HAT780" else "IndataConfig_Init_700_Series"
     body = re.search(r"Sub %s\(\)(.*?)End Sub" % sub, text, re.S).group(1)
     table = [0] * sum(GROUP_SIZES)
     for i, v in re.findall(r"InitConfig\((\d+)\) = (\d+)", body):
